@@ -8,8 +8,8 @@ Imports System.IO
 Public Class PZTPower
 
     ''' <summary>
-    ''' Fixed path shared by Load and Save, holding one address per line. Its folder is not created
-    ''' by this form.
+    ''' Fixed path shared by Load and Save, holding one address per line. Save creates its folder
+    ''' when it is missing.
     ''' </summary>
     Public settingfile As String = "C:\ptzcamera\settings.txt"
 
@@ -120,19 +120,22 @@ Public Class PZTPower
 
             End If
 
-            ' Nothing is read back from the cameras; each connection is closed once its command
-            ' has been written. Closing a client that never connected is allowed.
-            clientSocket1.Close()
-            clientSocket2.Close()
-            clientSocket3.Close()
-            clientSocket4.Close()
-            clientSocket5.Close()
-
         Catch ex As Exception
 
             ' Any address, connect or write error ends up here and is shown in full; nothing is
             ' retried.
             MsgBox(ex.ToString)
+
+        Finally
+
+            ' Nothing is read back from the cameras; each connection is closed once the commands
+            ' have been written or a send has failed. Closing a client that never connected is
+            ' allowed.
+            clientSocket1.Close()
+            clientSocket2.Close()
+            clientSocket3.Close()
+            clientSocket4.Close()
+            clientSocket5.Close()
 
         End Try
     End Sub
@@ -238,15 +241,17 @@ Public Class PZTPower
 
             End If
 
+        Catch ex As Exception
+
+            MsgBox(ex.ToString)
+
+        Finally
+
             clientSocket1.Close()
             clientSocket2.Close()
             clientSocket3.Close()
             clientSocket4.Close()
             clientSocket5.Close()
-
-        Catch ex As Exception
-
-            MsgBox(ex.ToString)
 
         End Try
     End Sub
@@ -256,6 +261,7 @@ Public Class PZTPower
     ''' </summary>
     Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
         Dim cameraCount As Integer = CBCount.Text
+        Directory.CreateDirectory(Path.GetDirectoryName(settingfile))
         ' This StreamWriter constructor replaces any existing contents of the file instead of
         ' appending.
         Dim writer As New StreamWriter(settingfile)
@@ -296,11 +302,17 @@ Public Class PZTPower
     Private Sub PZTPower_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim CameraCount As Integer = 0
 
-        Dim reader As New StreamReader(settingfile)
+        ' Before the first Save there is no settings file; it is read as an empty one.
+        Dim reader As TextReader = TextReader.Null
+        Try
+            reader = New StreamReader(settingfile)
+        Catch ex As FileNotFoundException
+        Catch ex As DirectoryNotFoundException
+        End Try
         ' Each line of the settings file is one camera address, in camera order, and the number of
         ' lines read becomes the camera count. For example, a file with three lines fills TxtIP1
-        ' to TxtIP3 and sets the count to 3.
-        While reader.Peek >= 0
+        ' to TxtIP3 and sets the count to 3. Lines after the fifth are not read.
+        While reader.Peek >= 0 AndAlso CameraCount < 5
             CameraCount += 1
             If CameraCount = 1 Then
                 TxtIP1.Text = reader.ReadLine
@@ -491,15 +503,17 @@ Public Class PZTPower
                 serverStream5.Write(data, 0, data.Length)
             End If
 
+        Catch ex As Exception
+
+            MsgBox(ex.ToString)
+
+        Finally
+
             clientSocket1.Close()
             clientSocket2.Close()
             clientSocket3.Close()
             clientSocket4.Close()
             clientSocket5.Close()
-
-        Catch ex As Exception
-
-            MsgBox(ex.ToString)
 
         End Try
     End Sub
@@ -554,15 +568,17 @@ Public Class PZTPower
             End If
 
 
+        Catch ex As Exception
+
+            MsgBox(ex.ToString)
+
+        Finally
+
             clientSocket1.Close()
             clientSocket2.Close()
             clientSocket3.Close()
             clientSocket4.Close()
             clientSocket5.Close()
-
-        Catch ex As Exception
-
-            MsgBox(ex.ToString)
 
         End Try
     End Sub
@@ -617,15 +633,17 @@ Public Class PZTPower
             End If
 
 
+        Catch ex As Exception
+
+            MsgBox(ex.ToString)
+
+        Finally
+
             clientSocket1.Close()
             clientSocket2.Close()
             clientSocket3.Close()
             clientSocket4.Close()
             clientSocket5.Close()
-
-        Catch ex As Exception
-
-            MsgBox(ex.ToString)
 
         End Try
     End Sub
@@ -680,15 +698,17 @@ Public Class PZTPower
 
             End If
 
+        Catch ex As Exception
+
+            MsgBox(ex.ToString)
+
+        Finally
+
             clientSocket1.Close()
             clientSocket2.Close()
             clientSocket3.Close()
             clientSocket4.Close()
             clientSocket5.Close()
-
-        Catch ex As Exception
-
-            MsgBox(ex.ToString)
 
         End Try
     End Sub

@@ -66,6 +66,10 @@ Public Class PZTPowerTests
             Next
             Assert.True(Find(form, "cbCamera3").Visible)
         End Using
+        Using form = ShowForm("127.0.0.1", "127.0.0.2", "127.0.0.3", "127.0.0.4", "127.0.0.5", "", "")
+            Assert.Equal("127.0.0.5", Find(form, "TxtIP5").Text)
+            Assert.Equal("5", Find(form, "CBCount").Text)
+        End Using
     End Sub
 
     <Fact>
@@ -89,6 +93,16 @@ Public Class PZTPowerTests
             Choose(form, "2")
             CType(Find(form, "BtnSave"), Button).PerformClick()
             Assert.Equal({"127.0.0.1", "127.0.0.2"}, File.ReadAllLines(form.settingfile))
+        End Using
+        ' First start: neither the settings file nor its folder is there yet.
+        Using form As New PZTPower()
+            form.settingfile = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName(), "settings.txt")
+            form.Show()
+            Assert.Equal("0", Find(form, "CBCount").Text)
+            Choose(form, "1")
+            Find(form, "TxtIP1").Text = "127.0.0.1"
+            CType(Find(form, "BtnSave"), Button).PerformClick()
+            Assert.Equal({"127.0.0.1"}, File.ReadAllLines(form.settingfile))
         End Using
     End Sub
 
